@@ -89,7 +89,7 @@ Namespace ASP
             Dim control60, control61 As System.Web.UI.HtmlControls.HtmlInputText
             Dim control62 As System.Web.UI.WebControls.DropDownList
             Dim parser As System.Web.UI.IParserAccessor = container
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(49012, 353, True))
+            parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                    <tr class=""TableData"">" & vbCrLf & "                                        <td style=""width: 3%"">" & vbCrLf & "                                        </td>" & vbCrLf & "                                        <td style=""width: 9%"">" & vbCrLf & "                                            "))
             control54 = __BuildControl__control54()
             parser.AddParsedSubObject(control54)
             parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                            "))
@@ -227,6 +227,24 @@ Namespace ASP
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
+        Private Function __BuildControlhdnMode() As System.Web.UI.HtmlControls.HtmlInputHidden
+            Dim ctrl As New System.Web.UI.HtmlControls.HtmlInputHidden()
+            Me.hdnMode = ctrl
+            DirectCast(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+            ctrl.ID = "hdnMode"
+            Return ctrl
+        End Function
+
+        <System.Diagnostics.DebuggerNonUserCode()>
+        Private Function __BuildControlhdnslno() As System.Web.UI.HtmlControls.HtmlInputHidden
+            Dim ctrl As New System.Web.UI.HtmlControls.HtmlInputHidden()
+            Me.hdnslno = ctrl
+            DirectCast(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+            ctrl.ID = "hdnslno"
+            Return ctrl
+        End Function
+
+        <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControldiv_damageentry() As System.Web.UI.HtmlControls.HtmlGenericControl
             Dim ctrl As New System.Web.UI.HtmlControls.HtmlGenericControl("div")
             Me.div_damageentry = ctrl
@@ -252,7 +270,7 @@ Namespace ASP
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Sub __BuildControl__control99(ByVal container As System.Web.UI.Control)
             Dim parser As System.Web.UI.IParserAccessor = container
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(49365, 2616, True))
+            parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                    <table class=""Grid"" style=""width: 100%"">" & vbCrLf & "                                    <tr class=""HeaderStyle"">" & vbCrLf & "                                        <td>Category</td><td>Item</td><td>Batch</td><td>Exp. Date</td><td>Qty</td><td>Type</td><td>Rate</td><td>Amount</td>" & vbCrLf & "                                    </tr>"))
         End Sub
 
         <System.Diagnostics.DebuggerNonUserCode()>

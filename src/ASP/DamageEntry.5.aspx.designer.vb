@@ -155,11 +155,11 @@ Partial Public Class pharmacystore_damageentry_aspx
         ctrl.TemplateControl = Me
         ctrl.ID = "DivView"
         ctrl.Visible = False
-        ctrl.SetAttribute("style", "padding: 4px; height: 100%;")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "padding: 4px; height: 100%;")
 
         Dim __parser As System.Web.UI.IParserAccessor = CType(ctrl, System.Web.UI.IParserAccessor)
 
-        __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(53740, 509, True))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                        <table style=""width: 100%;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                            <tr>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                <td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                    From" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                <td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                    "))
 
         Dim __ctrl1 As System.Web.UI.HtmlControls.HtmlInputText
         __ctrl1 = Me.__BuildControltxtFromDate
@@ -194,7 +194,7 @@ Partial Public Class pharmacystore_damageentry_aspx
         Dim __ctrl7 As System.Web.UI.HtmlControls.HtmlInputButton
         __ctrl7 = Me.__BuildControlbtnClear
         __parser.AddParsedSubObject(__ctrl7)
-        __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(54249, 360, True))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                            </tr>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                        </table>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                        <div id=""divViewList"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                        "))
 
         Dim __ctrl8 As System.Web.UI.HtmlControls.HtmlInputButton
         __ctrl8 = Me.__BuildControlbtndisphidden
@@ -209,7 +209,7 @@ Partial Public Class pharmacystore_damageentry_aspx
         Dim __ctrl10 As System.Web.UI.WebControls.Repeater
         __ctrl10 = Me.__BuildControlRptView
         __parser.AddParsedSubObject(__ctrl10)
-        __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(54609, 267, True))
+        __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                        </div>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                        <div style=""text-align: right;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                        "))
 
         Dim __ctrl11 As System.Web.UI.WebControls.Button
         __ctrl11 = Me.__BuildControlBtnCancel
@@ -235,10 +235,10 @@ Partial Public Class pharmacystore_damageentry_aspx
         ctrl.Name = "txtremarks"
         ctrl.ID = "txtremarks"
         ctrl.Rows = 2
-        ctrl.SetAttribute("autocomplete", "off")
-        ctrl.SetAttribute("spellcheck", "false")
-        ctrl.SetAttribute("class", "Mandatory")
-        ctrl.SetAttribute("style", "width: 99%;")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("autocomplete", "off")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("spellcheck", "false")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("class", "Mandatory")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 99%;")
 
         __BuildControltxtremarks = ctrl
     End Function
@@ -258,8 +258,8 @@ Partial Public Class pharmacystore_damageentry_aspx
 
         ctrl.TemplateControl = Me
         ctrl.ID = "divremarks"
-        ctrl.SetAttribute("style", "display: none;")
-        ctrl.SetAttribute("class", "divremarks")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "display: none;")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("class", "divremarks")
 
         Dim __parser As System.Web.UI.IParserAccessor = CType(ctrl, System.Web.UI.IParserAccessor)
 
@@ -286,7 +286,7 @@ Partial Public Class pharmacystore_damageentry_aspx
 
         Me.hdnChanged = ctrl
 
-        ctrl.SetAttribute("type", "hidden")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl.ID = "hdnChanged"
 
         __BuildControlhdnChanged = ctrl
@@ -305,7 +305,7 @@ Partial Public Class pharmacystore_damageentry_aspx
 
         Me.hdncancelled = ctrl
 
-        ctrl.SetAttribute("type", "hidden")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl.ID = "hdncancelled"
 
         __BuildControlhdncancelled = ctrl
@@ -324,7 +324,7 @@ Partial Public Class pharmacystore_damageentry_aspx
 
         Me.hdnNetAmount = ctrl
 
-        ctrl.SetAttribute("type", "hidden")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl.ID = "hdnNetAmount"
 
         __BuildControlhdnNetAmount = ctrl
@@ -389,12 +389,12 @@ Partial Public Class pharmacystore_damageentry_aspx
 
         Me.btnEntryCancel = ctrl
 
-        ctrl.SetAttribute("type", "button")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "button")
         ctrl.ID = "btnEntryCancel"
-        ctrl.SetAttribute("class", "NewButton")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("class", "NewButton")
         ctrl.Value = "Delete[Alt+L]"
-        ctrl.SetAttribute("tooltip", "Cancel")
-        ctrl.SetAttribute("style", "margin-right: 5px; width: 100px; height: 30px;")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("tooltip", "Cancel")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "margin-right: 5px; width: 100px; height: 30px;")
 
         __BuildControlbtnEntryCancel = ctrl
     End Function
@@ -484,8 +484,8 @@ Partial Public Class pharmacystore_damageentry_aspx
 
         ctrl.TemplateControl = Me
         ctrl.ID = "divFooterTools"
-        ctrl.SetAttribute("class", "LGBorder")
-        ctrl.SetAttribute("style", "box-sizing: border-box;" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                position: fixed; bottom: -4px; background-color: rgb(240,240,240); width: 100%;" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                padding: 10px; text-align: right;")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("class", "LGBorder")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "box-sizing: border-box;" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                position: fixed; bottom: -4px; background-color: rgb(240,240,240); width: 100%;" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                padding: 10px; text-align: right;")
 
         Dim __parser As System.Web.UI.IParserAccessor = CType(ctrl, System.Web.UI.IParserAccessor)
 
@@ -537,6 +537,25 @@ Partial Public Class pharmacystore_damageentry_aspx
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "            "))
 
         __BuildControldivFooterTools = ctrl
+    End Function
+
+    '''<summary>
+    '''__BuildControlhdntypeMode control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated method.
+    '''</remarks>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControlhdntypeMode() As System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim ctrl As System.Web.UI.HtmlControls.HtmlInputHidden
+        ctrl = New System.Web.UI.HtmlControls.HtmlInputHidden
+
+        Me.hdntypeMode = ctrl
+
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl.ID = "hdntypeMode"
+
+        __BuildControlhdntypeMode = ctrl
     End Function
 
     '''<summary>
@@ -771,7 +790,6 @@ Partial Public Class pharmacystore_damageentry_aspx
 
         ctrl.ContentTemplate = New System.Web.UI.CompiledTemplateBuilder(AddressOf Me.__BuildControl__control10)
         ctrl.ID = "UpdatePanel1"
-        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "height: 99%; width: 100%")
         Me.__BuildControl__control125(ctrl.Triggers)
 
         __BuildControlUpdatePanel1 = ctrl
@@ -791,9 +809,9 @@ Partial Public Class pharmacystore_damageentry_aspx
         Me.ItemWiseSearch = ctrl
 
         ctrl.ID = "ItemWiseSearch"
-        ctrl.SetAttribute("width", "100%")
-        ctrl.SetAttribute("height", "100%")
-        ctrl.SetAttribute("style", "display: none;")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("width", "100%")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("height", "100%")
+        CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "display: none;")
 
         Dim __parser As System.Web.UI.IParserAccessor = CType(ctrl, System.Web.UI.IParserAccessor)
 

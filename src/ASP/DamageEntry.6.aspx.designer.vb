@@ -8,10 +8,104 @@ Imports System.Web.UI.HtmlControls
 Namespace ASP
 Partial Public Class pharmacystore_damageentry_aspx
     Inherits Global.PharmacyStore_DamageEntry
+    Implements System.Web.SessionState.IRequiresSessionState
 
     Private Shared __stringResource As Object
 
     Private Shared __fileDependencies As Object
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControl__control2() As HtmlTitle
+        Dim result As HtmlTitle
+        Dim title As HtmlTitle = New HtmlTitle()
+        Dim parser As IParserAccessor = title
+        parser.AddParsedSubObject(New LiteralControl("Damage Entry"))
+        result = title
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControlLink(ByVal href As String) As HtmlLink
+        Dim result As HtmlLink
+        Dim link As HtmlLink = New HtmlLink()
+        link.Href = href
+        CType(link, IAttributeAccessor).SetAttribute("rel", "stylesheet")
+        CType(link, IAttributeAccessor).SetAttribute("type", "text/css")
+        result = link
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControlHead1() As HtmlHead
+        Dim result As HtmlHead
+        Dim head As HtmlHead = New HtmlHead("head")
+        Head1 = head
+        head.ID = "Head1"
+        Dim parser As IParserAccessor = head
+        parser.AddParsedSubObject(__BuildControl__control2())
+        parser.AddParsedSubObject(__BuildControlLink("../css/EMRStyle.css"))
+        parser.AddParsedSubObject(__BuildControlLink("../css/EMRPatientRecord.css"))
+        parser.AddParsedSubObject(__BuildControlLink("../jqueryui/css/cupertino/jquery-ui-1.10.0.custom.css"))
+        parser.AddParsedSubObject(__BuildControlLink("../css/NSStyle.css"))
+        parser.AddParsedSubObject(__BuildControlLink("../CSS/jquery-DT-pagination.css"))
+        parser.AddParsedSubObject(__BuildControlLink("../CSS/Store.css"))
+        head.SetRenderMethodDelegate(New RenderMethod(AddressOf __Render__control1))
+        result = head
+        Return result
+    End Function
+
+    ' The head's code blocks: the store and the decimals, for the page script.
+    Private Sub __Render__control1(ByVal __w As HtmlTextWriter, ByVal parameterContainer As Control)
+        For Each child As Control In parameterContainer.Controls
+            __w.Write(vbCrLf & "    ")
+            child.RenderControl(__w)
+        Next
+        __w.Write(vbCrLf & "    <script type=""text/javascript"" src=""../Scripts/jquery-1.10.2.min.js""></script>" & vbCrLf & "    <script type=""text/javascript"">" & vbCrLf & "        var StoreCounter = '")
+        __w.Write(Session("StoreCounter"))
+        __w.Write("', InveDecimal = ")
+        __w.Write(InveDecimal)
+        __w.Write(", ADecimal = ")
+        __w.Write(ADecimal)
+        __w.Write(";" & vbCrLf & "    </script>" & vbCrLf & "    <script type=""text/javascript"" src=""DamageEntry.js""></script>" & vbCrLf)
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControlScriptManager1() As ScriptManager
+        Dim result As ScriptManager
+        Dim manager As ScriptManager = New ScriptManager()
+        ScriptManager1 = manager
+        manager.ID = "ScriptManager1"
+        result = manager
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Sub __BuildControl__control9(ByVal __ctrl As Control)
+        Dim parser As IParserAccessor = __ctrl
+        parser.AddParsedSubObject(New LiteralControl(vbCrLf & "            <div class=""divLoadStatus"">" & vbCrLf & "                Processing.. Please Wait..." & vbCrLf & "            </div>" & vbCrLf & "        "))
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControlUpdateProgess1() As UpdateProgress
+        Dim result As UpdateProgress
+        Dim progress As UpdateProgress = New UpdateProgress()
+        UpdateProgess1 = progress
+        progress.ProgressTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf __BuildControl__control9))
+        progress.ID = "UpdateProgess1"
+        result = progress
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControlhdncount() As HtmlInputHidden
+        Dim result As HtmlInputHidden
+        Dim hidden As HtmlInputHidden = New HtmlInputHidden()
+        hdncount = hidden
+        CType(hidden, IAttributeAccessor).SetAttribute("type", "hidden")
+        hidden.ID = "hdncount"
+        result = hidden
+        Return result
+    End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlform1() As HtmlForm
@@ -28,10 +122,10 @@ Partial Public Class pharmacystore_damageentry_aspx
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    "))
         scriptManager = __BuildControlScriptManager1()
         parser.AddParsedSubObject(scriptManager)
-        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(54876, 369, True))
+        parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    "))
         updateProgress = __BuildControlUpdateProgess1()
         parser.AddParsedSubObject(updateProgress)
-        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(55245, 602, True))
+        parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    "))
         hiddenCount = __BuildControlhdncount()
         parser.AddParsedSubObject(hiddenCount)
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    "))
@@ -68,6 +162,13 @@ Partial Public Class pharmacystore_damageentry_aspx
         AddWrappedFileDependencies(__fileDependencies)
         Request.ValidateInput()
     End Sub
+
+    ' The page directive's AutoEventWireup="false".
+    Protected Overrides ReadOnly Property SupportAutoEvents() As Boolean
+        Get
+            Return False
+        End Get
+    End Property
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Public Overrides Function GetTypeHashCode() As Integer

@@ -10,6 +10,84 @@ Namespace ASP
 Partial Public Class pharmacystore_damageentry_aspx
     Inherits Global.PharmacyStore_DamageEntry
 
+    <DebuggerNonUserCode()> _
+    Private Function __BuildControl__control13() As DataBoundLiteralControl
+        Dim result As DataBoundLiteralControl
+        Dim ctrl As DataBoundLiteralControl = New DataBoundLiteralControl(3, 2)
+        ctrl.TemplateControl = Me
+        ctrl.SetStaticString(0, vbCrLf & "                                    <tr style=""width: 100%"" class=""TableData"">" & vbCrLf & "                                        <td style=""width: 3%; text-align: center"">" & vbCrLf & "                                            ")
+        ctrl.SetStaticString(1, vbCrLf & "                                        </td>" & vbCrLf & "                                        <td style=""width: 9%"">" & vbCrLf & "                                            ")
+        ctrl.SetStaticString(2, vbCrLf & "                                            ")
+        AddHandler ctrl.DataBinding, AddressOf __DataBind__control13
+        result = ctrl
+        Return result
+    End Function
+
+    Public Sub __DataBind__control13(ByVal sender As Object, ByVal e As EventArgs)
+        Dim container As RepeaterItem
+        Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
+        container = CType(target.BindingContainer, RepeaterItem)
+        target.SetDataBoundString(0, Convert.ToString(container.ItemIndex + 1, CultureInfo.CurrentCulture))
+        target.SetDataBoundString(1, Convert.ToString(container.DataItem("MCC_ALIAS"), CultureInfo.CurrentCulture))
+    End Sub
+
+    <DebuggerNonUserCode()> _
+    Private Function __BuildControl__control14() As HtmlInputHidden
+        Dim result As HtmlInputHidden
+        Dim ctrl As HtmlInputHidden = New HtmlInputHidden()
+        ctrl.TemplateControl = Me
+        CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl.ID = "hidCategory"
+        AddHandler ctrl.DataBinding, AddressOf __DataBinding__control14
+        result = ctrl
+        Return result
+    End Function
+
+    Public Sub __DataBinding__control14(ByVal sender As Object, ByVal e As EventArgs)
+        Dim container As RepeaterItem
+        Dim target As HtmlInputHidden = CType(sender, HtmlInputHidden)
+        container = CType(target.BindingContainer, RepeaterItem)
+        target.Value = Convert.ToString(container.DataItem("MCC_ALIAS"), CultureInfo.CurrentCulture)
+    End Sub
+
+    <DebuggerNonUserCode()> _
+    Private Function __BuildControl__control15() As HtmlInputHidden
+        Dim result As HtmlInputHidden
+        Dim ctrl As HtmlInputHidden = New HtmlInputHidden()
+        ctrl.TemplateControl = Me
+        CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
+        ctrl.ID = "hidCatCode"
+        AddHandler ctrl.DataBinding, AddressOf __DataBinding__control15
+        result = ctrl
+        Return result
+    End Function
+
+    Public Sub __DataBinding__control15(ByVal sender As Object, ByVal e As EventArgs)
+        Dim container As RepeaterItem
+        Dim target As HtmlInputHidden = CType(sender, HtmlInputHidden)
+        container = CType(target.BindingContainer, RepeaterItem)
+        target.Value = Convert.ToString(container.DataItem("MC_CODE"), CultureInfo.CurrentCulture)
+    End Sub
+
+    <DebuggerNonUserCode()> _
+    Private Function __BuildControl__control16() As DataBoundLiteralControl
+        Dim result As DataBoundLiteralControl
+        Dim ctrl As DataBoundLiteralControl = New DataBoundLiteralControl(2, 1)
+        ctrl.TemplateControl = Me
+        ctrl.SetStaticString(0, vbCrLf & "                                        </td>" & vbCrLf & "                                        <td style=""width: 28%;"">" & vbCrLf & "                                            ")
+        ctrl.SetStaticString(1, vbCrLf & "                                            " & vbCrLf & "                                            ")
+        AddHandler ctrl.DataBinding, AddressOf __DataBind__control16
+        result = ctrl
+        Return result
+    End Function
+
+    Public Sub __DataBind__control16(ByVal sender As Object, ByVal e As EventArgs)
+        Dim container As RepeaterItem
+        Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
+        container = CType(target.BindingContainer, RepeaterItem)
+        target.SetDataBoundString(0, Convert.ToString(container.DataItem("ITC_DESC"), CultureInfo.CurrentCulture))
+    End Sub
+
     ''' <summary>
     ''' The debugger steps over this method.
     ''' </summary>

@@ -3,6 +3,18 @@ Partial Public Class pharmacystore_damageentry_aspx
     Inherits Global.PharmacyStore_DamageEntry
 
     '''<summary>
+    '''__BuildControl__control11 control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated method. Do not modify the contents of this method with the code editor.
+    '''</remarks>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Private Sub __BuildControl__control11(ByVal __ctrl As System.Web.UI.Control)
+      Dim __parser As System.Web.UI.IParserAccessor = CType(__ctrl, System.Web.UI.IParserAccessor)
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                <table id=""tblDamageEntry"" class=""Grid"" style=""width: 100%"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    <tr class=""HeaderStyle"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                        <td style=""width: 100%"" colspan=""7"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                            PHARMACY STOCK IN DAMAGE ENROLLMENT" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                        </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    </tr>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    <tr class=""HeaderStyle"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                        <td>Sl#</td><td>Category</td><td>Item</td><td>Batch</td><td>Exp. Date</td><td>Qty</td><td>Type</td><td>Rate</td><td>Amount</td><td></td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                                    </tr>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                            "))
+    End Sub
+
+    '''<summary>
     '''__BuildControl__control12 control.
     '''</summary>
     '''<remarks>

@@ -104,6 +104,190 @@ Namespace ASP
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
+        Private Function __BuildControlBtnloadStockInOutLetOrStore() As HtmlInputButton
+            Dim ctrl As New HtmlInputButton()
+            BtnloadStockInOutLetOrStore = ctrl
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("type", "button")
+            ctrl.ID = "BtnloadStockInOutLetOrStore"
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("style", "display: none;")
+            Return ctrl
+        End Function
+
+        <System.Diagnostics.DebuggerNonUserCode()>
+        Private Function __BuildControlhidReorderLevel() As HtmlInputHidden
+            Dim ctrl As New HtmlInputHidden()
+            hidReorderLevel = ctrl
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
+            ctrl.ID = "hidReorderLevel"
+            Return ctrl
+        End Function
+
+        <System.Diagnostics.DebuggerNonUserCode()>
+        Private Function __BuildControlhidslno() As HtmlInputHidden
+            Dim ctrl As New HtmlInputHidden()
+            hidslno = ctrl
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
+            ctrl.ID = "hidslno"
+            Return ctrl
+        End Function
+
+        <System.Diagnostics.DebuggerNonUserCode()>
+        Private Function __BuildControlhdnQtyDecimal() As HtmlInputHidden
+            Dim ctrl As New HtmlInputHidden()
+            hdnQtyDecimal = ctrl
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
+            ctrl.ID = "hdnQtyDecimal"
+            Return ctrl
+        End Function
+
+        <System.Diagnostics.DebuggerNonUserCode()>
+        Private Function __BuildControlhdnremark() As HtmlTextArea
+            Dim ctrl As New HtmlTextArea()
+            hdnremark = ctrl
+            ctrl.Name = "hdnremark"
+            ctrl.ID = "hdnremark"
+            ctrl.Rows = 2
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("autocomplete", "off")
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("spellcheck", "false")
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("class", "Dictionary")
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("style", "width: 98%; margin-top: 5px; display: none;")
+            Return ctrl
+        End Function
+
+        <System.Diagnostics.DebuggerNonUserCode()>
+        Private Function __BuildControltxtSlNo() As HtmlInputText
+            Dim ctrl As New HtmlInputText()
+            txtSlNo = ctrl
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("type", "text")
+            ctrl.Name = "SlNo"
+            ctrl.ID = "txtSlNo"
+            ctrl.Size = 15
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("autocomplete", "off")
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("style", "width: 90%;")
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("readonly", "readonly")
+            Return ctrl
+        End Function
+
+        <System.Diagnostics.DebuggerNonUserCode()>
+        Private Function __BuildControllblcancel() As HtmlGenericControl
+            Dim ctrl As New HtmlGenericControl("label")
+            lblcancel = ctrl
+            ctrl.ID = "lblcancel"
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("style", "color: Red;")
+            Dim parser As IParserAccessor = ctrl
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                    "))
+            Return ctrl
+        End Function
+
+        <System.Diagnostics.DebuggerNonUserCode()>
+        Private Function __BuildControlDatelbl() As HtmlInputText
+            Dim ctrl As New HtmlInputText()
+            Datelbl = ctrl
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("type", "text")
+            ctrl.Name = "Datelbl"
+            ctrl.ID = "Datelbl"
+            ctrl.Size = 11
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("autocomplete", "off")
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("style", "width: 90%;")
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("readonly", "readonly")
+            Return ctrl
+        End Function
+
+        <System.Diagnostics.DebuggerNonUserCode()>
+        Private Function __BuildControltxtDsescription() As HtmlInputText
+            Dim ctrl As New HtmlInputText()
+            txtDsescription = ctrl
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("type", "text")
+            ctrl.Name = "txtDsescription"
+            ctrl.ID = "txtDsescription"
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("style", "width: 95%;")
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("autocomplete", "off")
+            ctrl.MaxLength = 40
+            Return ctrl
+        End Function
+
+        <System.Diagnostics.DebuggerNonUserCode()>
+        Private Function __BuildControltxtTotal() As HtmlInputText
+            Dim ctrl As New HtmlInputText()
+            txtTotal = ctrl
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("type", "text")
+            ctrl.Name = "txtTotal"
+            ctrl.ID = "txtTotal"
+            ctrl.Size = 11
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("style", "text-align: right;" & vbCrLf & "                                        width: 90%;")
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("autocomplete", "off")
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("readonly", "readonly")
+            Return ctrl
+        End Function
+
+        <System.Diagnostics.DebuggerNonUserCode()>
+        Private Function __BuildControlhidInSlno() As HtmlInputHidden
+            Dim ctrl As New HtmlInputHidden()
+            hidInSlno = ctrl
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
+            ctrl.ID = "hidInSlno"
+            Return ctrl
+        End Function
+
+        <System.Diagnostics.DebuggerNonUserCode()>
+        Private Function __BuildControlhidIndentNo() As HtmlInputHidden
+            Dim ctrl As New HtmlInputHidden()
+            hidIndentNo = ctrl
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
+            ctrl.ID = "hidIndentNo"
+            Return ctrl
+        End Function
+
+        <System.Diagnostics.DebuggerNonUserCode()>
+        Private Function __BuildControlIndentDataDiv() As HtmlGenericControl
+            Dim ctrl As New HtmlGenericControl("div")
+            IndentDataDiv = ctrl
+            ctrl.ID = "IndentDataDiv"
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("class", "LGBorder")
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("style", "margin: 0px; padding: 10px; width: 100%;" & vbCrLf & "                        box-sizing: border-box; background-color: rgb(240,240,240);")
+            Dim parser As IParserAccessor = ctrl
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                        <table style=""width: 100%"">" & vbCrLf & "                            <tr class=""TableHeader"">" & vbCrLf & "                                <td style=""width: 3%"">" & vbCrLf & "                                    Sl.No." & vbCrLf & "                                </td>" & vbCrLf & "                                <td style=""width: 9%"">" & vbCrLf & "                                    " & "Category" & vbCrLf & "                                </td>" & vbCrLf & "                                <td style=""width: 7%; text-align: center"">" & vbCrLf & "                                    "))
+            parser.AddParsedSubObject(__BuildControltxtSlNo())
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                    "))
+            parser.AddParsedSubObject(__BuildControllblcancel())
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                </td>" & vbCrLf & "                                <td style=""width: 9%"">" & vbCrLf & "                                    "))
+            parser.AddParsedSubObject(__BuildControlDatelbl())
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                </td>" & vbCrLf & "                                <td style=""width: 40%"">" & vbCrLf & "                                    "))
+            parser.AddParsedSubObject(__BuildControltxtDsescription())
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                </td>" & vbCrLf & "                                <td style=""width: 15%"">" & vbCrLf & "                                    " & vbCrLf & "                                </td>" & vbCrLf & "                                <td style=""width: 17%"">" & vbCrLf & "                                    "))
+            parser.AddParsedSubObject(__BuildControltxtTotal())
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                </td>" & vbCrLf & "                            </tr>" & vbCrLf & "                        </table>" & vbCrLf & "                        "))
+            parser.AddParsedSubObject(__BuildControlhidInSlno())
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                        "))
+            parser.AddParsedSubObject(__BuildControlhidIndentNo())
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                    "))
+            Return ctrl
+        End Function
+
+        <System.Diagnostics.DebuggerNonUserCode()>
+        Private Function __BuildControldivSpacer() As HtmlGenericControl
+            Dim ctrl As New HtmlGenericControl("div")
+            divSpacer = ctrl
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("class", "spacerdiv")
+            ctrl.ID = "divSpacer"
+            Dim parser As IParserAccessor = ctrl
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                    "))
+            Return ctrl
+        End Function
+
+        <System.Diagnostics.DebuggerNonUserCode()>
+        Private Function __BuildControlDivFunctionKeys() As HtmlGenericControl
+            Dim ctrl As New HtmlGenericControl("div")
+            DivFunctionKeys = ctrl
+            ctrl.ID = "DivFunctionKeys"
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("class", "")
+            DirectCast(ctrl, IAttributeAccessor).SetAttribute("style", "width: 97.5%; margin-top: -15px;" & vbCrLf & "                        color: black;")
+            Dim parser As IParserAccessor = ctrl
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                        <div id=""DivItemWiseSearch"" class=""FuctionButtonStyle"">" & vbCrLf & "                            <span class=""FKey"">F4</span> Item Wise Search" & vbCrLf & "                        </div>" & vbCrLf & "                    "))
+            Return ctrl
+        End Function
+
+        <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlDivEntry() As HtmlGenericControl
             Dim ctrl As New HtmlGenericControl("div")
             DivEntry = ctrl
@@ -315,7 +499,7 @@ Namespace ASP
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Sub __BuildControl__control118(ByVal __ctrl As Control)
             Dim parser As IParserAccessor = __ctrl
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(51981, 1759, True))
+            parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                            <table class=""Grid"" style=""width: 100%"">" & vbCrLf & "                                <tr class=""HeaderStyle"">" & vbCrLf & "                                    <td>#</td><td>Date</td><td>Description</td><td>Amount</td><td>User</td><td></td>" & vbCrLf & "                                </tr>"))
         End Sub
 
         <System.Diagnostics.DebuggerNonUserCode()>
