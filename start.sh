@@ -10,7 +10,7 @@ psql_admin() { su postgres -c "psql -v ON_ERROR_STOP=1 -tAc \"$1\""; }
     psql_admin "CREATE ROLE pharmacystore LOGIN PASSWORD 'pharmacystore'"
 [ "$(psql_admin "SELECT 1 FROM pg_database WHERE datname = 'pharmacystore'")" = 1 ] ||
     psql_admin "CREATE DATABASE pharmacystore OWNER pharmacystore"
-PGPASSWORD=pharmacystore psql -h 127.0.0.1 -U pharmacystore -d pharmacystore -q -v ON_ERROR_STOP=1 \
+PGPASSWORD=pharmacystore PGOPTIONS="-c client_min_messages=warning" psql -h 127.0.0.1 -U pharmacystore -d pharmacystore -q -v ON_ERROR_STOP=1 \
     -f src/App_Data/schema.sql -f stubs/sampledata.sql
 
 mkdir -p run/tmp

@@ -731,7 +731,7 @@ Partial Class PharmacyStore_DamageEntry
     Protected Sub btnSearch_ServerClick(sender As Object, e As EventArgs) Handles btnSearch.ServerClick
 
         Try
-            If txtFromDate.Value.Trim.Length <= 0 And txtSlNo.Value.Trim.Length <= 0 And CmbType.SelectedIndex <= 0 Then
+            If txtFromDate.Value.Trim.Length <= 0 And txtdmslno.Value.Trim.Length <= 0 And CmbType.SelectedIndex <= 0 Then
                 _GenFun.RunScript(Me, "ShowError('Warning','Please enter any searching criteria  ');", True)
                 txtFromDate.Focus()
                 Exit Try

@@ -547,7 +547,7 @@ Namespace ASP
             ctrl.SetStaticString(2, vbCrLf & "                                    </td>" & vbCrLf & "                                    <td style=""width: 20%; height: 20px;"">" & vbCrLf & "                                        ")
             ctrl.SetStaticString(3, vbCrLf & "                                    </td>" & vbCrLf & "                                    <td style=""width: 20%; height: 20px; text-align: right; padding-right: 10%;"">" & vbCrLf & "                                        ")
             ctrl.SetStaticString(4, vbCrLf & "                                        " & vbCrLf & "                                    </td>" & vbCrLf & "                                    <td style=""width: 20%; height: 20px;"">" & vbCrLf & "                                        ")
-            ctrl.SetStaticString(5, "s" & vbCrLf & "                                    </td>" & vbCrLf & "                                    <td>" & vbCrLf & "                                        ")
+            ctrl.SetStaticString(5, vbCrLf & "                                    </td>" & vbCrLf & "                                    <td>" & vbCrLf & "                                        ")
             AddHandler ctrl.DataBinding, AddressOf __DataBind__control122
             Return ctrl
         End Function
