@@ -106,6 +106,7 @@ var DictionaryFields = {
 
 function LoadDictionary(box) {
     var sCurWord = box.value, RequestUrl;
+    $(box).data('word', sCurWord);
     switch (box.id.replace(/_ctl\d+_/, '_')) {
         case "rptDamageEntry_txtFooterItemDesc":
             RequestUrl = "PharmacyStoreAjaxRequest.aspx?ReqType=PS_DamageItem&Word=" + escape(sCurWord.toUpperCase()) + "&stcode=" + StoreCounter + "&Inde=undefined&from=Damage&InvDeci=" + InveDecimal;
@@ -162,10 +163,15 @@ function OpenItemLookup() {
 var saveChecked = false;
 
 $(document).on('keyup', '[id$=_txtFooterItemDesc]', function (e) {
-    if (e.which === 27 || this.value === '') {
+    if (e.which === 27) {
         HidedivDictionary();
-    } else if (e.which !== 9 && e.which !== 13) {
-        LoadDictionary(this);
+    } else if (this.value !== $(this).data('word')) {
+        if (this.value === '') {
+            $(this).data('word', '');
+            HidedivDictionary();
+        } else {
+            LoadDictionary(this);
+        }
     }
 }).on('click', '#divDictionary tr.DictionaryRow', function () {
     PickBatch($(this).data('batch'));
