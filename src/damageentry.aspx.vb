@@ -672,7 +672,7 @@ Partial Class PharmacyStore_DamageEntry
                     ''to check if atleast one item is un-deleted
 
                     itemsaveCount = DamageItemList.FindAll(Function(Item) Not Item.Removed).Count
-                    If itemsaveCount = 0 AndAlso hdnslno.Value.Trim.Length = 0 Then
+                    If itemsaveCount = 0 Then
                         _GenFun.RunScript(Me, "ShowError('Warning','No Item Found');", False)
                         Return
                     End If

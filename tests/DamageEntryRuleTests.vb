@@ -54,6 +54,17 @@ Public Class DamageEntryRuleTests
     End Sub
 
     <Fact>
+    Public Sub AnEntryWhoseRowsWereAllRemovedHasNoItem()
+        Dim session As New PageSession()
+        session.AddRow(NewItem(10), "2")
+        session.Post(image:=session.ButtonName("$imgDelete", 0))
+        Dim serial As String = session.Fields("txtSlNo")
+        session.Post(button:="btSave")
+        Assert.True(session.ShowsMessage("Warning", "No Item Found"))
+        Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM PSTDAMAST WHERE DM_NO = @p0", serial))
+    End Sub
+
+    <Fact>
     Public Sub ASerialNumberThatExistsIsNotSavedAgain()
         Dim word As String = NewItem(10)
         Dim first As New PageSession()
