@@ -217,7 +217,7 @@ Partial Class PharmacyStore_DamageEntry
                             _GenFun.RunScript(Me, "$('#rptDamageEntry_imgbtnclear').hide();", True)
                         End If
                         Return
-                    ElseIf CInt(DirectCast(ctrl.FindControl("txtFooterQty"), HtmlInputText).Value.Trim()) = 0 Then
+                    ElseIf CDbl(DirectCast(ctrl.FindControl("txtFooterQty"), HtmlInputText).Value.Trim()) = 0.0 Then
                         _GenFun.RunScript(Me, "ShowError('Warning','Quantity Must be greater than 0');", False)
                         DirectCast(ctrl.FindControl("txtFooterQty"), HtmlInputText).Focus()
                         If hdnMode.Value = "E" Then
@@ -721,6 +721,7 @@ Partial Class PharmacyStore_DamageEntry
             End If
         Catch ex As Exception
             _GenFun.AddToLogFile("Method : " + Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + System.Web.HttpContext.Current.Request.RawUrl(), ex, "", "")
+            _GenFun.RunScript(Me, "ShowError('Error','Error on Saving');", True)
         End Try
     End Sub
     Protected Sub clear()
