@@ -16,28 +16,23 @@ Partial Public Class pharmacystore_damageentry_aspx
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControl__control2() As HtmlTitle
-        Dim result As HtmlTitle
         Dim title As HtmlTitle = New HtmlTitle()
         Dim parser As IParserAccessor = title
         parser.AddParsedSubObject(New LiteralControl("Damage Entry"))
-        result = title
-        Return result
+        Return title
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlLink(ByVal href As String) As HtmlLink
-        Dim result As HtmlLink
         Dim link As HtmlLink = New HtmlLink()
         link.Href = href
         CType(link, IAttributeAccessor).SetAttribute("rel", "stylesheet")
         CType(link, IAttributeAccessor).SetAttribute("type", "text/css")
-        result = link
-        Return result
+        Return link
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlHead1() As HtmlHead
-        Dim result As HtmlHead
         Dim head As HtmlHead = New HtmlHead("head")
         Head1 = head
         head.ID = "Head1"
@@ -50,8 +45,7 @@ Partial Public Class pharmacystore_damageentry_aspx
         parser.AddParsedSubObject(__BuildControlLink("../CSS/jquery-DT-pagination.css"))
         parser.AddParsedSubObject(__BuildControlLink("../CSS/Store.css"))
         head.SetRenderMethodDelegate(New RenderMethod(AddressOf __Render__control1))
-        result = head
-        Return result
+        Return head
     End Function
 
     ' The head's code blocks: the store and the decimals, for the page script.
@@ -71,12 +65,10 @@ Partial Public Class pharmacystore_damageentry_aspx
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlScriptManager1() As ScriptManager
-        Dim result As ScriptManager
         Dim manager As ScriptManager = New ScriptManager()
         ScriptManager1 = manager
         manager.ID = "ScriptManager1"
-        result = manager
-        Return result
+        Return manager
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -87,29 +79,24 @@ Partial Public Class pharmacystore_damageentry_aspx
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlUpdateProgess1() As UpdateProgress
-        Dim result As UpdateProgress
         Dim progress As UpdateProgress = New UpdateProgress()
         UpdateProgess1 = progress
         progress.ProgressTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf __BuildControl__control9))
         progress.ID = "UpdateProgess1"
-        result = progress
-        Return result
+        Return progress
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlhdncount() As HtmlInputHidden
-        Dim result As HtmlInputHidden
         Dim hidden As HtmlInputHidden = New HtmlInputHidden()
         hdncount = hidden
         CType(hidden, IAttributeAccessor).SetAttribute("type", "hidden")
         hidden.ID = "hdncount"
-        result = hidden
-        Return result
+        Return hidden
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlform1() As HtmlForm
-        Dim result As HtmlForm
         Dim form As HtmlForm = New HtmlForm()
         form1 = form
         form.ID = "form1"
@@ -135,8 +122,7 @@ Partial Public Class pharmacystore_damageentry_aspx
         itemSearch = __BuildControlItemWiseSearch()
         parser.AddParsedSubObject(itemSearch)
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    "))
-        result = form
-        Return result
+        Return form
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -172,8 +158,7 @@ Partial Public Class pharmacystore_damageentry_aspx
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Public Overrides Function GetTypeHashCode() As Integer
-        Dim hashCode As Integer = -629236482
-        Return hashCode
+        Return -629236482
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -190,8 +175,7 @@ Friend Class FastObjectFactory_app_web_damageentry_aspx_90240c59
     End Sub
 
     Public Shared Function Create_ASP_pharmacystore_damageentry_aspx() As Object
-        Dim page As Object = New ASP.pharmacystore_damageentry_aspx()
-        Return page
+        Return New ASP.pharmacystore_damageentry_aspx()
     End Function
 End Class
 End Namespace
