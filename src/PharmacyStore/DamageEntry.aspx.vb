@@ -12,7 +12,7 @@ Partial Class PharmacyStore_DamageEntry
     Public count As Integer = 0
 
 
-    Dim _storeBLL As New Cylaza.Mediware.CAS.Domain.PharmacyStoreBLL()
+    Dim _storeBLL As New PharmacyStoreBLL()
 
     Private _GenFun As New GenFunction
     Public InveDecimal As Integer
@@ -21,13 +21,11 @@ Partial Class PharmacyStore_DamageEntry
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
 
-        Dim dt As New DataTable
-
         Try
             _GenFun.CheckSession()
-            Dim objPharmacyStore As New Cylaza.Mediware.CAS.Domain.PharmacyStoreBLL
+            Dim objPharmacyStore As New PharmacyStoreBLL
 
-            dt = objPharmacyStore.GetInventorySettingsForHospital()
+            Dim dt As DataTable = objPharmacyStore.GetInventorySettingsForHospital()
             If dt.Rows.Count > 0 Then
                 InveDecimal = dt.Rows(0)("HON_INVENTORYDECIMAL")
                 ADecimal = dt.Rows(0)("HON_DECIMAL")
@@ -50,17 +48,14 @@ Partial Class PharmacyStore_DamageEntry
                 btnPrint.Visible = False
                 btncancelview1.Visible = False
 
-                Dim DtStoreParam As DataTable
-
-                DtStoreParam = New Cylaza.Mediware.CAS.Domain.PharmacyStoreBLL().GetStoreParams(Session("StoreCounter"))
+                Dim DtStoreParam As DataTable = New PharmacyStoreBLL().GetStoreParams(Session("StoreCounter"))
                 If Not IsNothing(DtStoreParam) And DtStoreParam.Rows.Count > 0 Then
 
                     hdnQtyDecimal.Value = DtStoreParam.Rows(0)("PSN_GRNQTYDECIMAL")
                 End If
             End If
         Catch ex As Exception
-            Dim gn As New GenFunction
-            gn.AddToLogFile("Method : " + Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + System.Web.HttpContext.Current.Request.RawUrl(), ex, "", "")
+            _GenFun.AddToLogFile("Method : " + Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + System.Web.HttpContext.Current.Request.RawUrl(), ex, "", "")
         End Try
 
     End Sub
@@ -72,34 +67,29 @@ Partial Class PharmacyStore_DamageEntry
         txtTotal.Value = ""
         lblcancel.InnerText = ""
     End Sub
-    Private Sub LoadRepeater(PurSlno As String)
+    Private Sub LoadRepeater(DamageSlno As String)
 
-        hdnslno.Value = PurSlno
+        hdnslno.Value = DamageSlno
         rptDamageEntry.Visible = False
         btSave.Visible = False
         btnPrint.Visible = True
         btnEntryCancel.Visible = True
         rptDamageEntryn.Visible = True
         Try
-            Dim dtsett As DataTable
-            dtsett = New DataTable
+            Dim dtEntry As DataTable = New PharmacyStoreBLL().GetDamageEntries(DamageSlno)
 
-            dtsett = New PharmacyStoreBLL().GetDamageEntries(PurSlno)
-
-            If dtsett.Rows.Count > 0 Then
-                rptDamageEntryn.DataSource = dtsett
+            If dtEntry.Rows.Count > 0 Then
+                rptDamageEntryn.DataSource = dtEntry
                 rptDamageEntryn.DataBind()   'Sl#, Category, Item, Batch, Exp. Date,Qty, Type, Rate, Amount
-                txtDsescription.Value = IIf(IsDBNull(dtsett.Rows(0)("DMC_DESCRIPTION")), "", dtsett.Rows(0)("DMC_DESCRIPTION"))
-                Datelbl.Value = _GenFun.GetDateString(IIf(IsDBNull(dtsett.Rows(0)("DMD_DATE")), "", dtsett.Rows(0)("DMD_DATE")), "dd/MM/yyyy")
+                txtDsescription.Value = IIf(IsDBNull(dtEntry.Rows(0)("DMC_DESCRIPTION")), "", dtEntry.Rows(0)("DMC_DESCRIPTION"))
+                Datelbl.Value = _GenFun.GetDateString(IIf(IsDBNull(dtEntry.Rows(0)("DMD_DATE")), "", dtEntry.Rows(0)("DMD_DATE")), "dd/MM/yyyy")
 
-                txtTotal.Value = IIf(IsDBNull(dtsett.Rows(0)("DMN_AMOUNT")), "", FormatNumber(dtsett.Rows(0)("DMN_AMOUNT"), ADecimal, , , ))
+                txtTotal.Value = IIf(IsDBNull(dtEntry.Rows(0)("DMN_AMOUNT")), "", FormatNumber(dtEntry.Rows(0)("DMN_AMOUNT"), ADecimal, , , ))
 
-                hidslno.Value = IIf(IsDBNull(dtsett.Rows(0)("DMC_SLNO")), "", dtsett.Rows(0)("DMC_SLNO"))
-                txtSlNo.Value = IIf(IsDBNull(dtsett.Rows(0)("DM_NO")), "", dtsett.Rows(0)("DM_NO"))
+                hidslno.Value = IIf(IsDBNull(dtEntry.Rows(0)("DMC_SLNO")), "", dtEntry.Rows(0)("DMC_SLNO"))
+                txtSlNo.Value = IIf(IsDBNull(dtEntry.Rows(0)("DM_NO")), "", dtEntry.Rows(0)("DM_NO"))
 
-                Dim Cancel As String = ""
-
-                Cancel = IIf(IsDBNull(dtsett.Rows(0)("DMC_CANCEL")), "", dtsett.Rows(0)("DMC_CANCEL"))
+                Dim Cancel As String = IIf(IsDBNull(dtEntry.Rows(0)("DMC_CANCEL")), "", dtEntry.Rows(0)("DMC_CANCEL"))
                 If Cancel = "Y" Then
                     lblcancel.Visible = True
                     hdncancelled.Value = "C"
@@ -138,8 +128,7 @@ Partial Class PharmacyStore_DamageEntry
             rptDamageEntry.DataSource = dt
             rptDamageEntry.DataBind()   'Sl#, Category, Item, Batch, Exp. Date,Qty, Type, Rate, Amount
         Catch ex As Exception
-            Dim gn As New GenFunction
-            gn.AddToLogFile("Method : " + Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + System.Web.HttpContext.Current.Request.RawUrl(), ex, "", "")
+            _GenFun.AddToLogFile("Method : " + Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + System.Web.HttpContext.Current.Request.RawUrl(), ex, "", "")
         End Try
 
     End Function
@@ -147,8 +136,6 @@ Partial Class PharmacyStore_DamageEntry
     Protected Sub rptDamageEntry_ItemCommand(source As Object, e As RepeaterCommandEventArgs) Handles rptDamageEntry.ItemCommand
 
         Try
-            Dim StCatCode As String = ""
-            Dim vPurTypeSearch As String = ""
             Dim dr As DataRow
             _GenFun.RunScript(Me, "$('#btnEntryCancel').hide()", True)
             Dim dt As New DataTable
@@ -322,8 +309,6 @@ Partial Class PharmacyStore_DamageEntry
                         dr("DAN_AMOUNT") = DirectCast(.FindControl("txtFooterAmt"), HtmlInputText).Value
                         dr("ITNBATCH_QTY") = DirectCast(.FindControl("hidfooterbatchqty"), HtmlInputHidden).Value
                         dr("MCC_BATCHRQD") = DirectCast(.FindControl("hidfooterbatchrqd"), HtmlInputHidden).Value
-                        StCatCode = DirectCast(.FindControl("hidfooteritcslno"), HtmlInputHidden).Value
-                        vPurTypeSearch = DirectCast(.FindControl("hidFooterItemCode"), HtmlInputHidden).Value
 
 
                         If dt.Select("[ITC_SLNO]='" + DirectCast(.FindControl("hidfooteritcslno"), HtmlInputHidden).Value + "' AND [IT_CODE]='" + DirectCast(.FindControl("hidFooterItemCode"), HtmlInputHidden).Value + "' AND [ITC_BATCHNO]='" + DirectCast(.FindControl("hidFooterBatchCode"), HtmlInputHidden).Value + "' ").Count = 0 Then
@@ -445,17 +430,13 @@ Partial Class PharmacyStore_DamageEntry
                         rptDamageEntry.DataSource = dt
                         rptDamageEntry.DataBind()
 
-                        Dim Amount, FreeAmount, RateTotal, QtyTotal As Double
-                        Amount = 0
-                        FreeAmount = 0
-                        RateTotal = 0
-                        QtyTotal = 0
+                        Dim Amount As Double = 0
                         For Each row As DataRow In dt.Select("[REMOVED]<>1")
 
-                            QtyTotal = QtyTotal + row("DAN_QTY") * row("ITN_PRATE")
+                            Amount = Amount + row("DAN_QTY") * row("ITN_PRATE")
 
                         Next
-                        txtTotal.Value = FormatNumber(QtyTotal, ADecimal, , , TriState.True)
+                        txtTotal.Value = FormatNumber(Amount, ADecimal, , , TriState.True)
 
                         _GenFun.RunScript(Me, "$('#rptDamageEntry_txtFooterCategory').focus();", True)
 
@@ -465,11 +446,6 @@ Partial Class PharmacyStore_DamageEntry
                     _GenFun.RunScript(Me, "HidedivDictionary(); ", True)
 
                     Dim ctrl As Control = rptDamageEntry.Controls(rptDamageEntry.Controls.Count - 1).Controls(0)
-                    Dim itemBatchDesc, itemBatchCode As String
-
-                    itemBatchDesc = ""
-                    itemBatchCode = ""
-
                     DirectCast(ctrl.FindControl("txtFooterBatchName"), HtmlInputText).Value = String.Empty
                     DirectCast(ctrl.FindControl("hidFooterBatchCode"), HtmlInputHidden).Value = String.Empty
                     DirectCast(ctrl.FindControl("hidfooterdocno"), HtmlInputHidden).Value = String.Empty
@@ -524,7 +500,7 @@ Partial Class PharmacyStore_DamageEntry
             Dim slno As Integer = _storeBLL.GetSlNo
             Dim itemsaveCount As Integer
             Dim updateStatus As String = ""
-            Dim objPurchase As New DamageDto
+            Dim objDamage As New DamageDto
 
             'Save button validation
             If rptDamageEntry.Items.Count > 0 Then
@@ -536,7 +512,7 @@ Partial Class PharmacyStore_DamageEntry
 
             If valid = True Then
 
-                With objPurchase
+                With objDamage
                     .DMC_DESCRIPTION = txtDsescription.Value.Trim
                     .DMC_CANCEL = "N"
 
@@ -648,8 +624,8 @@ Partial Class PharmacyStore_DamageEntry
                             Else
                                 objdamageItem.DAN_AMOUNT = DirectCast(.Items(count).FindControl("hiditemtotamt"), HtmlInputHidden).Value
                             End If
-                            objdamageItem.Saved = If(DirectCast(.Items(count).FindControl("hidSaved"), HtmlInputHidden).Value = 1, True, False)
-                            objdamageItem.Removed = If(DirectCast(.Items(count).FindControl("hidRemoved"), HtmlInputHidden).Value = 1, True, False)
+                            objdamageItem.Saved = DirectCast(.Items(count).FindControl("hidSaved"), HtmlInputHidden).Value = 1
+                            objdamageItem.Removed = DirectCast(.Items(count).FindControl("hidRemoved"), HtmlInputHidden).Value = 1
 
 
                             If Not _GenFun.ConvertToDate(Datelbl.Value.Trim, objdamageItem.DMD_DATE, "dd/MM/yyyy") Then
@@ -681,14 +657,12 @@ Partial Class PharmacyStore_DamageEntry
 
                 End With
 
-                updateStatus = ""
-                updateStatus = New PharmacyStoreBLL().SaveDamageEntry(objPurchase)
+                updateStatus = New PharmacyStoreBLL().SaveDamageEntry(objDamage)
                 If updateStatus = "True" Then
                     _GenFun.RunScript(Me, "ShowError('Info','Data Saved Successfully');", False)
                     btncancelview1_Click(Nothing, Nothing)
                 ElseIf updateStatus = Nothing Then
                     _GenFun.RunScript(Me, "ShowError('Warning','Insufficient Quantity on Stock');", False)
-                    btndelete.Visible = True
                     btndelete.Visible = True
                     btncancelview1.Visible = False
                     btnPrint.Visible = False
@@ -698,14 +672,12 @@ Partial Class PharmacyStore_DamageEntry
                 ElseIf updateStatus = "Duplicate_DMNO" Then
                     _GenFun.RunScript(Me, "ShowError('Error','Serial No. Already exist Please reload the page....');", False)
                     btndelete.Visible = True
-                    btndelete.Visible = True
                     btncancelview1.Visible = False
                     btnPrint.Visible = False
                     btnEntryCancel.Visible = False
                     Return
                 Else
                     _GenFun.RunScript(Me, "ShowError('Error','Error on Saving');", True)
-                    btndelete.Visible = True
                     btndelete.Visible = True
                     btncancelview1.Visible = False
                     btnPrint.Visible = False
@@ -739,7 +711,7 @@ Partial Class PharmacyStore_DamageEntry
 
             End If
 
-            Dim dt As New DataTable
+            Dim dt As DataTable
             Dim actEntry As New PharmacyStoreBLL
 
             Dim dtSort As DataTable
@@ -769,8 +741,8 @@ Partial Class PharmacyStore_DamageEntry
 
 
             If CmbType.SelectedIndex > 0 Then
-                Dim bettween As String = CmbType.SelectedItem.ToString()
-                vWhereCondition = vWhereCondition + " and PSTDAMAST.DMN_AMOUNT " + bettween + " '" + txtAmountSearch.Value.Replace("'", "''") + "'"
+                Dim comparison As String = CmbType.SelectedItem.ToString()
+                vWhereCondition = vWhereCondition + " and PSTDAMAST.DMN_AMOUNT " + comparison + " '" + txtAmountSearch.Value.Replace("'", "''") + "'"
 
             End If
 
@@ -825,8 +797,7 @@ Partial Class PharmacyStore_DamageEntry
         CmbType.SelectedValue = "0"
         txtAmountSearch.Value = ""
 
-        Dim dtwhereAcclist As New DataTable
-        RptView.DataSource = dtwhereAcclist
+        RptView.DataSource = New DataTable
         RptView.DataBind()
         hdntypeMode.Value = "V"
     End Sub
@@ -844,8 +815,7 @@ Partial Class PharmacyStore_DamageEntry
 
         divFooterTools.Visible = True
         btnEntryCancel.Visible = False
-        Dim dtwhereAcclist As New DataTable
-        RptView.DataSource = dtwhereAcclist
+        RptView.DataSource = New DataTable
         RptView.DataBind()
         hdntypeMode.Value = ""
 
@@ -979,13 +949,13 @@ Partial Class PharmacyStore_DamageEntry
         Dim genFun = New GenFunction
         Dim listItems As List(Of Itemlist) = New List(Of Itemlist)
         Try
-            Dim dt As New DataTable
-            Dim objPurchase As New PharmacyStoreBLL
+            Dim dt As DataTable
+            Dim objPharmacyStore As New PharmacyStoreBLL
             Dim Itmlist As Itemlist
 
 
 
-            dt = objPurchase.GetMedicinebyname(itemcode)
+            dt = objPharmacyStore.GetMedicinebyname(itemcode)
 
             If dt.Rows.Count > 0 Then
 
@@ -1093,8 +1063,7 @@ Partial Class PharmacyStore_DamageEntry
     Protected Sub btndelete_Click(sender As Object, e As EventArgs) Handles btndelete.Click
 
         Dim valid As Boolean = True
-        Dim objPurchase As DamageDto
-        objPurchase = New DamageDto
+        Dim objDamage As New DamageDto
 
 
         If lblcancel.InnerText <> "" Then
@@ -1113,9 +1082,8 @@ Partial Class PharmacyStore_DamageEntry
 
 
             Dim deletedStatus As Boolean
-            Dim QtyString As String
 
-            With objPurchase
+            With objDamage
                 .DMC_CANCEL = "Y"
                 .DMC_SLNO = hdnslno.Value
                 .US_CODE = Session("UserCode")
@@ -1132,7 +1100,6 @@ Partial Class PharmacyStore_DamageEntry
 
                         Dim objdamageItem As New DamageItemDto
                         objdamageItem.DMC_CANCEL = "Y"
-                        QtyString = ""
                         objdamageItem.DM_NO = txtSlNo.Value.Trim
                         objdamageItem.DMC_SLNO = CType(.Items(count).FindControl("hdndmcslno"), HtmlInputHidden).Value
                         objdamageItem.ITC_DOCNO = CType(.Items(count).FindControl("hdnItemDocNo"), HtmlInputHidden).Value
@@ -1154,7 +1121,7 @@ Partial Class PharmacyStore_DamageEntry
             Dim objPharmabll As PharmacyStoreBLL = New PharmacyStoreBLL
 
             'function to delete the damage entry item.
-            deletedStatus = objPharmabll.deleteDamageEntry(objPurchase)
+            deletedStatus = objPharmabll.deleteDamageEntry(objDamage)
             If deletedStatus Then
                 _GenFun.RunScript(Me, "ShowError('Info','Data deleted Successfully');", False)
                 hdntypeMode.Value = ""
@@ -1206,8 +1173,7 @@ Partial Class PharmacyStore_DamageEntry
         DivFunctionKeys.Visible = True
         divSpacer.Visible = True
         setFields()
-        Dim dtwhereAcclist As New DataTable
-        rptDamageEntry.DataSource = dtwhereAcclist
+        rptDamageEntry.DataSource = New DataTable
         rptDamageEntry.DataBind()
         rptDamageEntry.Visible = True
 
@@ -1221,12 +1187,11 @@ Partial Class PharmacyStore_DamageEntry
         Dim txdate As DateTime
         Dim flag As Integer
         Try
-            Dim _purSetBll As New PharmacyStoreBLL()
+            Dim storeBLL As New PharmacyStoreBLL()
             If Not genFun.ConvertToDate(paramData, txdate, "dd/MM/yyyy") Then
                 Throw New Exception("Invalid date")
             End If
-            Dim i As Integer = _purSetBll.CheckMonthlyProcessExists(obj.Session("StoreCounter"), txdate, "S")
-            flag = i
+            flag = storeBLL.CheckMonthlyProcessExists(obj.Session("StoreCounter"), txdate, "S")
         Catch ex As Exception
             genFun.AddToLogFile("Method : " + Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + System.Web.HttpContext.Current.Request.RawUrl(), ex, "", "")
             If (ex.Message.Contains("Invalid date")) Then
